@@ -263,7 +263,7 @@ Partial Class frmMain
         '
         'SerialPort1
         '
-        Me.SerialPort1.ParityReplace = CType(37, Byte)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Me.SerialPort1.ParityReplace = CType(37, Byte)
         Me.SerialPort1.ReadTimeout = 300
         Me.SerialPort1.WriteTimeout = 250
         '

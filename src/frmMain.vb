@@ -126,6 +126,22 @@ Public Class frmMain
 
         btnDisconnect.Enabled = False
 
+        ' Mono's SerialPort never raises DataReceived, so there one background thread calls the
+        ' handler whenever the open port has bytes waiting.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Dim poll As New Threading.Thread(Sub()
+                                                 Do
+                                                     Try
+                                                         If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
+                                                     Catch ex As Exception
+                                                     End Try
+                                                     Threading.Thread.Sleep(10)
+                                                 Loop Until IsDisposed
+                                             End Sub)
+            poll.IsBackground = True
+            poll.Start()
+        End If
+
     End Sub
     Friend Sub Initialize()
 
