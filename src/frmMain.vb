@@ -987,7 +987,8 @@ Public Class frmMain
         Try
             Me.Cursor = Cursors.AppStarting
 
-            System.Diagnostics.Process.Start(WebSite)
+            ' Debian's Mono starts no program for an address, so there xdg-open is started by name.
+            If Type.GetType("Mono.Runtime") Is Nothing Then System.Diagnostics.Process.Start(WebSite) Else System.Diagnostics.Process.Start("xdg-open", WebSite)
 
         Catch ex As Exception
             ' InStr returns a position, and any non-zero position counts as True.
