@@ -16,7 +16,7 @@ Friend Class Session
         If Environment.GetEnvironmentVariable("STAND_IN_DIR") Is Nothing Then
             Throw New InvalidOperationException("Run the tests through stubs/run: the program opens every serial port it lists.")
         End If
-        Run("line", device)
+        Assert.Equal(0, Run("line", device))
         Answerer.Start()
         Answers.Enqueue("OK")
         Form.Show()
