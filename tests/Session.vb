@@ -53,6 +53,15 @@ Friend Class Session
         Loop
     End Sub
 
+    ' Pumps the window's messages for a while, so that any late reply is shown.
+    Public Sub Pump(ByVal seconds As Double)
+        Dim deadline As DateTime = Now.AddSeconds(seconds)
+        Do While Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
     ' Whether text and a CR are the last such text in Received Data, and in that color.
     Public Function Shown(ByVal text As String, ByVal color As Drawing.Color) As Boolean
         Dim at As Integer = Form.rtbReceived.Text.LastIndexOf(text & vbCr)
@@ -62,8 +71,8 @@ Friend Class Session
         Form.rtbReceived.Select(Form.rtbReceived.TextLength, 0)
     End Function
 
-    ' Asserts that these messages were sent, in red, and that the device's reply starting with
-    ' the last one's reply comes in black.
+    ' Asserts that these messages were sent, in red, and waits until the text after the last of
+    ' them holds the device's reply.
     Public Sub Sends(ByVal reply As String, ParamArray ByVal messages As String())
         For Each message As String In messages
             Assert.True(Shown(message, Drawing.Color.Red), message & " not sent in " & Form.rtbReceived.Text)

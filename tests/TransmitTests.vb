@@ -10,8 +10,7 @@ Public Class TransmitTests
             s.Form.txtTransmit.Text = "*01P=" & vbCr & "*01V="
             s.Form.btnSend.PerformClick()
             s.Sends("#01P=", "*01V=")
-            Threading.Thread.Sleep(1500)
-            s.WaitFor(Function() True)
+            s.Pump(1.5)
             Assert.DoesNotContain("#01V=", s.Form.rtbReceived.Text)
         End Using
     End Sub
@@ -110,8 +109,7 @@ Public Class TransmitTests
             s.Sends("#01IN=", "*01IN")
             Assert.True(s.Form.cmbPort.Enabled AndAlso s.Form.cmbCommands.Enabled AndAlso s.Form.MenuStrip1.Enabled AndAlso s.Form.btnRun.Enabled)
             Dim stopped As String = s.Form.rtbReceived.Text
-            Threading.Thread.Sleep(1500)
-            s.WaitFor(Function() True)
+            s.Pump(1.5)
             Assert.Equal(stopped, s.Form.rtbReceived.Text)
         End Using
     End Sub
