@@ -13,6 +13,8 @@ Public Class frmMain
     Dim colorReceive As Color = Color.Black
     Dim colorTransmit As Color = Color.Red
     Delegate Sub AppendRtb(ByVal strText As String)
+    ' Mono's RichTextBox takes no lone CR as a line break, so there rtbReceived shows each CR as CR LF.
+    Dim strShownCr As String = If(Type.GetType("Mono.Runtime") Is Nothing, vbCr, vbCrLf)
 
     ' WebSite starting points
     Public PlyWebAddress As String = "http://www.maker-home.example/"
@@ -468,7 +470,7 @@ Public Class frmMain
         End If
 
         rtbReceived.SelectionColor = Color.Red
-        rtbReceived.AppendText(txtTransmit.Text & Chr(13))
+        rtbReceived.AppendText((txtTransmit.Text & Chr(13)).Replace(vbCr, strShownCr))
         rtbReceived.SelectionColor = Color.Black
     End Sub
 
@@ -502,7 +504,7 @@ Public Class frmMain
                 Dim d As New AppendRtb(AddressOf UpdateRTB)
                 Me.Invoke(d, New Object() {strText})
             Else
-                rtbReceived.AppendText(strText)
+                rtbReceived.AppendText(strText.Replace(vbCr, strShownCr))
                 rtbReceived.ScrollToCaret()
             End If
         End If
@@ -913,7 +915,7 @@ Public Class frmMain
         SerialPort1.Write(tmpCommand)
         rtbReceived.SelectionColor = Color.Red
         txtTransmit.Text = "*" & strID & Inquire
-        rtbReceived.AppendText(tmpCommand)
+        rtbReceived.AppendText(tmpCommand.Replace(vbCr, strShownCr))
         rtbReceived.SelectionColor = Color.Black
         ' Send is left enabled so the same inquiry can be repeated from txtTransmit.
         btnSend.Enabled = True
@@ -926,14 +928,14 @@ Public Class frmMain
         SerialPort1.Write(tmpCommand)
         rtbReceived.SelectionColor = Color.Red
         txtTransmit.Text = "*" & strID & "WE"
-        rtbReceived.AppendText(tmpCommand)
+        rtbReceived.AppendText(tmpCommand.Replace(vbCr, strShownCr))
 
         tmpCommand = "*" & strID & cmd & Chr(13)
         SerialPort1.Write(tmpCommand)
         btnSend.Enabled = False
         txtTransmit.Text = "*" & strID & cmd
         rtbReceived.SelectionColor = Color.Red
-        rtbReceived.AppendText(tmpCommand)
+        rtbReceived.AppendText(tmpCommand.Replace(vbCr, strShownCr))
         rtbReceived.SelectionColor = Color.Black
         rtbReceived.ScrollToCaret()
     End Sub

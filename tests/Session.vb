@@ -62,23 +62,24 @@ Friend Class Session
         Loop
     End Sub
 
-    ' Whether text and a CR are the last such text in Received Data, and in that color.
+    ' Whether text stands on a line of its own in Received Data and, on the last such line, is in
+    ' that color.
     Public Function Shown(ByVal text As String, ByVal color As Drawing.Color) As Boolean
-        Dim at As Integer = Form.rtbReceived.Text.LastIndexOf(text & vbCr)
-        If at < 0 Then Return False
-        Form.rtbReceived.Select(at, text.Length)
+        Dim line As Integer = Array.LastIndexOf(Form.rtbReceived.Lines, text)
+        If line < 0 Then Return False
+        Form.rtbReceived.Select(Form.rtbReceived.GetFirstCharIndexFromLine(line), text.Length)
         Shown = Form.rtbReceived.SelectionColor = color
         Form.rtbReceived.Select(Form.rtbReceived.TextLength, 0)
     End Function
 
-    ' Asserts that these messages were sent, in red, and waits until the text after the last of
-    ' them holds the device's reply.
+    ' Asserts that these messages were sent, each on a line in red, and waits until the lines after
+    ' the last of them hold the device's reply.
     Public Sub Sends(ByVal reply As String, ParamArray ByVal messages As String())
         For Each message As String In messages
             Assert.True(Shown(message, Drawing.Color.Red), message & " not sent in " & Form.rtbReceived.Text)
         Next
-        Dim text As Func(Of String) = Function() Form.rtbReceived.Text
-        If reply <> "" Then WaitFor(Function() text().Substring(text().LastIndexOf(messages.Last() & vbCr)).Contains(reply))
+        Dim lines As Func(Of String()) = Function() Form.rtbReceived.Lines
+        If reply <> "" Then WaitFor(Function() lines().Skip(Array.LastIndexOf(lines(), messages.Last())).Any(Function(line) line.Contains(reply)))
     End Sub
 
     ' Runs an action and asserts that it sent nothing.

@@ -16,13 +16,15 @@ Public Class TransmitTests
     End Sub
 
     <Fact>
-    Public Sub RepliesAreShownInBlackOnceTheirCrArrives()
+    Public Sub RepliesAreShownInBlackOnALineOfTheirOwnOnceTheirCrArrives()
         Using s As New Session()
             s.Form.strResponse = "#01P1"
             s.Form.cmbCommands.SelectedIndex = 1
-            s.WaitFor(Function() s.Form.rtbReceived.Text.Contains("#01P1#01P1="))
-            Dim reply As String = s.Form.rtbReceived.Text.Substring(s.Form.rtbReceived.Text.IndexOf("#01P1#01P1="))
-            Assert.True(s.Shown(reply.TrimEnd(ChrW(13)), Color.Black))
+            s.Sends("#01P1#01P1=", "*01P1")
+            Dim lines As String() = s.Form.rtbReceived.Lines
+            Dim reply As String = lines(Array.LastIndexOf(lines, "*01P1") + 1)
+            Assert.StartsWith("#01P1#01P1=", reply)
+            Assert.True(s.Shown(reply, Color.Black))
             Assert.Equal("", s.Form.strResponse)
         End Using
     End Sub
