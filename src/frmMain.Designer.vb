@@ -263,7 +263,7 @@ Partial Class frmMain
         '
         'SerialPort1
         '
-        If Type.GetType("Mono.Runtime") Is Nothing Then Me.SerialPort1.ParityReplace = CType(37, Byte)
+        If Not blnMono Then Me.SerialPort1.ParityReplace = CType(37, Byte)
         Me.SerialPort1.ReadTimeout = 300
         Me.SerialPort1.WriteTimeout = 250
         '

@@ -13,8 +13,10 @@ Public Class frmMain
     Dim colorReceive As Color = Color.Black
     Dim colorTransmit As Color = Color.Red
     Delegate Sub AppendRtb(ByVal strText As String)
+    ' Whether the program runs under Mono, where some of its parts behave otherwise.
+    Dim blnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
     ' Mono's RichTextBox takes no lone CR as a line break, so there rtbReceived shows each CR as CR LF.
-    Dim strShownCr As String = If(Type.GetType("Mono.Runtime") Is Nothing, vbCr, vbCrLf)
+    Dim strShownCr As String = If(blnMono, vbCrLf, vbCr)
 
     ' WebSite starting points
     Public PlyWebAddress As String = "http://www.maker-home.example/"
@@ -130,7 +132,7 @@ Public Class frmMain
 
         ' Mono's SerialPort never raises DataReceived, so there one background thread calls the
         ' handler whenever the open port has bytes waiting.
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+        If blnMono Then
             Dim poll As New Threading.Thread(Sub()
                                                  Do
                                                      Try
@@ -990,7 +992,7 @@ Public Class frmMain
             Me.Cursor = Cursors.AppStarting
 
             ' Debian's Mono starts no program for an address, so there xdg-open is started by name.
-            If Type.GetType("Mono.Runtime") Is Nothing Then System.Diagnostics.Process.Start(WebSite) Else System.Diagnostics.Process.Start("xdg-open", WebSite)
+            If Not blnMono Then System.Diagnostics.Process.Start(WebSite) Else System.Diagnostics.Process.Start("xdg-open", WebSite)
 
         Catch ex As Exception
             ' InStr returns a position, and any non-zero position counts as True.
