@@ -169,12 +169,12 @@ Public Class frmMain
                         ' Someone else has erred. Try again.
                         strResponse = ""
                     Else
-                        ' A reply with "?" only in the first position is taken as coming from ID
-                        ' 00. A "?" anywhere after the first character is treated as garbled data,
-                        ' and the form closes.
+                        ' A reply with "?" only in the first position also holds the responding
+                        ' ID in characters 2 and 3. A "?" anywhere after the first character is
+                        ' treated as garbled data, and the form closes.
                         If Mid(strResponse, 1, 1) = "?" And InStr(2, strResponse, "?") = 0 Then
-                            strID = "00"              ' Careless enough to do *SV=Enter when you know your ID 
-                            strOrigID = "00"
+                            strID = Mid(strResponse, 2, 2)
+                            strOrigID = strID
                         ElseIf InStr(2, strResponse, "?") > 0 Then
                             ' It didn't understand.
                             sMsg = "Incoming data is garbled ( " & strResponse & " )"
@@ -436,6 +436,8 @@ Public Class frmMain
             SerialPort1.Open()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         ' An empty strID means no device has been identified yet. After one is found, reconnecting
@@ -501,13 +503,16 @@ Public Class frmMain
     Friend Sub UpdateRTB(ByVal strText As String)
         If rtbReceived.Visible = True Then
             ' DataReceived calls this off the UI thread, so the append is marshalled through
-            ' Invoke. The invoked call and this outer call both clear strResponse.
+            ' BeginInvoke: Invoke would wait for the UI thread, which waits for this thread while it
+            ' closes the port. Only this outer call clears strResponse, as the invoked call runs
+            ' later, when the next reply may have begun to arrive.
             If rtbReceived.InvokeRequired Then
                 Dim d As New AppendRtb(AddressOf UpdateRTB)
-                Me.Invoke(d, New Object() {strText})
+                Me.BeginInvoke(d, New Object() {strText})
             Else
                 rtbReceived.AppendText(strText.Replace(vbCr, strShownCr))
                 rtbReceived.ScrollToCaret()
+                Exit Sub
             End If
         End If
         ' The buffer is cleared even when the box is hidden, so the next reply starts fresh.

@@ -27,9 +27,13 @@ Public Class ConnectTests
             Session.ProgramFolder & """ && timeout 30 mono DemoSoftware.exe & " & answer & "'"))
     End Sub
 
-    <Fact>
-    Public Sub ConnectIdentifiesAPpt2()
-        Using s As New Session()
+    ' A reply may begin with "?" instead of "#"; it holds the ID all the same.
+    <Theory>
+    <InlineData("")>
+    <InlineData("--mark ?")>
+    Public Sub ConnectIdentifiesAPpt2(ByVal device As String)
+        Using s As New Session(device)
+            Assert.Equal({"Honeywell Terminal Software"}, s.Boxes)
             Assert.Equal({"01", "PPT2"}, {s.Form.strID, s.Form.strPPTtype})
             Assert.Equal("*01", s.Form.txtTransmit.Text)
             Assert.True(s.Form.SerialPort1.IsOpen)
@@ -59,6 +63,22 @@ Public Class ConnectTests
             Assert.Equal(scanRate, s.Form.ScanRateToolStripMenuItem.Visible)
             Assert.Equal(7, s.Form.cmbBaud.Items.Count)
             Assert.Equal("Temp  °F", s.Form.cmbCommands.Items(3))
+        End Using
+    End Sub
+
+    ' As when the chosen port was unplugged after start: the error box, and Connect can be tried again.
+    <Fact>
+    Public Sub ConnectToAPortThatDoesNotOpenShowsTheErrorAndProbesNothing()
+        Using s As New Session(connect:=False)
+            s.Form.cmbPort.Text = IO.Path.Combine(Environment.GetEnvironmentVariable("STAND_IN_DIR"), "unplugged")
+            s.Form.btnConnect.PerformClick()
+            Assert.Equal({"Honeywell Terminal Software", ""}, s.Boxes)
+            Assert.Null(s.Form.sMsg)
+            Assert.True(s.Form.btnConnect.Enabled AndAlso Not s.Form.SerialPort1.IsOpen)
+            Assert.Equal(Cursors.Default, s.Form.Cursor)
+            s.Form.cmbPort.Text = s.Form.cmbPort.Items(0)
+            s.Form.btnConnect.PerformClick()
+            Assert.Equal("01", s.Form.strID)
         End Using
     End Sub
 

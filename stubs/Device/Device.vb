@@ -3,6 +3,7 @@
 ' replies ("#" + ID + name + "=" + value + CR) to standard output; stubs/run joins it to a
 ' pseudo-terminal with socat.
 ' Arguments: [ID (01)] [type string (04.45S4V)] [G or A, gauge or absolute (G)] [register 020 (00000)]
+'            [the mark that begins each reply (#)]
 Module Device
 
     Const FullScalePsi As Double = 30
@@ -18,6 +19,7 @@ Module Device
     Private Saved As Dictionary(Of String, String)
     Private Gauge As Boolean = True
     Private Register020 As String = "00000"
+    Private Mark As String = "#"
     Private Streaming As Threading.Timer
 
     Sub Main(ByVal args As String())
@@ -25,6 +27,7 @@ Module Device
         If args.Length > 1 Then Values("V") = args(1)
         If args.Length > 2 Then Gauge = args(2) <> "A"
         If args.Length > 3 Then Register020 = args(3)
+        If args.Length > 4 Then Mark = args(4)
         Saved = New Dictionary(Of String, String)(Values)
 
         Dim input As IO.Stream = Console.OpenStandardInput()
@@ -82,7 +85,7 @@ Module Device
     End Sub
 
     Private Sub Reply(ByVal name As String, ByVal value As String)
-        Dim bytes As Byte() = Text.Encoding.ASCII.GetBytes("#" & Values("ID") & name & "=" & value & vbCr)
+        Dim bytes As Byte() = Text.Encoding.ASCII.GetBytes(Mark & Values("ID") & name & "=" & value & vbCr)
         SyncLock Output
             Output.Write(bytes, 0, bytes.Length)
             Output.Flush()
