@@ -47,13 +47,13 @@ Partial Class frmMain
         Me.ProductionDateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SoftwareVersionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ScanRateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rate0_1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rate0_2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rate0_5ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rate1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rate2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rate5ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rate10ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.SamplesSecondToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CommunicationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -358,61 +358,61 @@ Partial Class frmMain
         'ScanRateToolStripMenuItem
         '
         Me.ScanRateToolStripMenuItem.AutoToolTip = True
-        Me.ScanRateToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripMenuItem7, Me.ToolStripMenuItem8, Me.ToolStripSeparator1, Me.SamplesSecondToolStripMenuItem})
+        Me.ScanRateToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Rate0_1ToolStripMenuItem, Me.Rate0_2ToolStripMenuItem, Me.Rate0_5ToolStripMenuItem, Me.Rate1ToolStripMenuItem, Me.Rate2ToolStripMenuItem, Me.Rate5ToolStripMenuItem, Me.Rate10ToolStripMenuItem, Me.ToolStripSeparator1, Me.SamplesSecondToolStripMenuItem})
         Me.ScanRateToolStripMenuItem.Enabled = False
         Me.ScanRateToolStripMenuItem.Name = "ScanRateToolStripMenuItem"
         Me.ScanRateToolStripMenuItem.Size = New System.Drawing.Size(67, 20)
         Me.ScanRateToolStripMenuItem.Text = "&ScanRate"
         Me.ScanRateToolStripMenuItem.ToolTipText = "Reading Rate(s) for the Pressure Transduce"
         '
-        'ToolStripMenuItem2
+        'Rate0_1ToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(162, 22)
-        Me.ToolStripMenuItem2.Text = "0.1"
-        Me.ToolStripMenuItem2.ToolTipText = "samples/second"
+        Me.Rate0_1ToolStripMenuItem.Name = "Rate0_1ToolStripMenuItem"
+        Me.Rate0_1ToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.Rate0_1ToolStripMenuItem.Text = "0.1"
+        Me.Rate0_1ToolStripMenuItem.ToolTipText = "samples/second"
         '
-        'ToolStripMenuItem3
+        'Rate0_2ToolStripMenuItem
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(162, 22)
-        Me.ToolStripMenuItem3.Text = "0.2"
-        Me.ToolStripMenuItem3.ToolTipText = "samples/second"
+        Me.Rate0_2ToolStripMenuItem.Name = "Rate0_2ToolStripMenuItem"
+        Me.Rate0_2ToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.Rate0_2ToolStripMenuItem.Text = "0.2"
+        Me.Rate0_2ToolStripMenuItem.ToolTipText = "samples/second"
         '
-        'ToolStripMenuItem4
+        'Rate0_5ToolStripMenuItem
         '
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(162, 22)
-        Me.ToolStripMenuItem4.Text = "0.5"
-        Me.ToolStripMenuItem4.ToolTipText = "samples/second"
+        Me.Rate0_5ToolStripMenuItem.Name = "Rate0_5ToolStripMenuItem"
+        Me.Rate0_5ToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.Rate0_5ToolStripMenuItem.Text = "0.5"
+        Me.Rate0_5ToolStripMenuItem.ToolTipText = "samples/second"
         '
-        'ToolStripMenuItem5
+        'Rate1ToolStripMenuItem
         '
-        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(162, 22)
-        Me.ToolStripMenuItem5.Text = "1"
-        Me.ToolStripMenuItem5.ToolTipText = "samples/second"
+        Me.Rate1ToolStripMenuItem.Name = "Rate1ToolStripMenuItem"
+        Me.Rate1ToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.Rate1ToolStripMenuItem.Text = "1"
+        Me.Rate1ToolStripMenuItem.ToolTipText = "samples/second"
         '
-        'ToolStripMenuItem6
+        'Rate2ToolStripMenuItem
         '
-        Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Size = New System.Drawing.Size(162, 22)
-        Me.ToolStripMenuItem6.Text = "2"
-        Me.ToolStripMenuItem6.ToolTipText = "samples/second"
+        Me.Rate2ToolStripMenuItem.Name = "Rate2ToolStripMenuItem"
+        Me.Rate2ToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.Rate2ToolStripMenuItem.Text = "2"
+        Me.Rate2ToolStripMenuItem.ToolTipText = "samples/second"
         '
-        'ToolStripMenuItem7
+        'Rate5ToolStripMenuItem
         '
-        Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Size = New System.Drawing.Size(162, 22)
-        Me.ToolStripMenuItem7.Text = "5"
-        Me.ToolStripMenuItem7.ToolTipText = "samples/second"
+        Me.Rate5ToolStripMenuItem.Name = "Rate5ToolStripMenuItem"
+        Me.Rate5ToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.Rate5ToolStripMenuItem.Text = "5"
+        Me.Rate5ToolStripMenuItem.ToolTipText = "samples/second"
         '
-        'ToolStripMenuItem8
+        'Rate10ToolStripMenuItem
         '
-        Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Size = New System.Drawing.Size(162, 22)
-        Me.ToolStripMenuItem8.Text = "10"
-        Me.ToolStripMenuItem8.ToolTipText = "samples/second"
+        Me.Rate10ToolStripMenuItem.Name = "Rate10ToolStripMenuItem"
+        Me.Rate10ToolStripMenuItem.Size = New System.Drawing.Size(162, 22)
+        Me.Rate10ToolStripMenuItem.Text = "10"
+        Me.Rate10ToolStripMenuItem.ToolTipText = "samples/second"
         '
         'ToolStripSeparator1
         '
@@ -829,13 +829,13 @@ Partial Class frmMain
     Friend WithEvents ProductionDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SoftwareVersionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ScanRateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rate0_1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rate0_2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rate0_5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rate1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rate2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rate5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rate10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CommunicationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FactoryDefaultToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BaudToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -603,8 +603,8 @@ Public Class frmMain
     End Sub
 
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub Rate0_1ToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                               ByVal e As System.EventArgs) Handles Rate0_1ToolStripMenuItem.Click
         ' For the same menu rate, a PPT2 gets a value ten times the one sent to other types. For
         ' example, 0.1 samples/second sends I=M1000 instead of I=M100.
         If strPPTtype = "PPT2" Then
@@ -614,8 +614,8 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub Rate0_2ToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                               ByVal e As System.EventArgs) Handles Rate0_2ToolStripMenuItem.Click
         If strPPTtype = "PPT2" Then
             SendCommand("I=M500")
         Else
@@ -623,8 +623,8 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub Rate0_5ToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                               ByVal e As System.EventArgs) Handles Rate0_5ToolStripMenuItem.Click
         If strPPTtype = "PPT2" Then
             SendCommand("I=M200")
         Else
@@ -632,23 +632,23 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+    Private Sub Rate1ToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                             ByVal e As System.EventArgs) Handles Rate1ToolStripMenuItem.Click
         SendCommand("I=R1")
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
+    Private Sub Rate2ToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                             ByVal e As System.EventArgs) Handles Rate2ToolStripMenuItem.Click
         SendCommand("I=R2")
     End Sub
 
-    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
+    Private Sub Rate5ToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                             ByVal e As System.EventArgs) Handles Rate5ToolStripMenuItem.Click
         SendCommand("I=R5")
     End Sub
 
-    Private Sub ToolStripMenuItem8_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
+    Private Sub Rate10ToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                              ByVal e As System.EventArgs) Handles Rate10ToolStripMenuItem.Click
         SendCommand("I=R10")
     End Sub
 

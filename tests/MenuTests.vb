@@ -20,8 +20,8 @@ Public Class MenuTests
     <InlineData("--type 02.4A0S2", "I=M100 I=M50 I=M20 I=R1 I=R2 I=R5 I=R10")>
     Public Sub ScanRateSendsTenTimesTheMilliRateToAPpt2(ByVal device As String, ByVal rates As String)
         Using s As New Session(device)
-            Dim items As ToolStripMenuItem() = {s.Form.ToolStripMenuItem2, s.Form.ToolStripMenuItem3, s.Form.ToolStripMenuItem4,
-                s.Form.ToolStripMenuItem5, s.Form.ToolStripMenuItem6, s.Form.ToolStripMenuItem7, s.Form.ToolStripMenuItem8}
+            Dim items As ToolStripMenuItem() = {s.Form.Rate0_1ToolStripMenuItem, s.Form.Rate0_2ToolStripMenuItem, s.Form.Rate0_5ToolStripMenuItem,
+                s.Form.Rate1ToolStripMenuItem, s.Form.Rate2ToolStripMenuItem, s.Form.Rate5ToolStripMenuItem, s.Form.Rate10ToolStripMenuItem}
             For Each pair In items.Zip(rates.Split(" "c), Function(item, rate) New With {item, rate})
                 pair.item.PerformClick()
                 s.Sends("#01" & pair.rate, "*01WE", "*01" & pair.rate)
