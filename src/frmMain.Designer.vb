@@ -68,7 +68,7 @@ Partial Class frmMain
         Me.StoreBValueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReadBValueToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ReadBValueToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
         Me.StoreCValueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReadCValueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StoreDValueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -468,7 +468,7 @@ Partial Class frmMain
         'StoreValuesToolStripMenuItem
         '
         Me.StoreValuesToolStripMenuItem.AutoToolTip = True
-        Me.StoreValuesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StoreAValueToolStripMenuItem, Me.StoreBValueToolStripMenuItem, Me.ToolStripSeparator2, Me.ReadBValueToolStripMenuItem, Me.StoreCValueToolStripMenuItem, Me.StoreDValueToolStripMenuItem})
+        Me.StoreValuesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StoreAValueToolStripMenuItem, Me.StoreBValueToolStripMenuItem, Me.ToolStripSeparator2, Me.ToolStripSeparator6, Me.StoreCValueToolStripMenuItem, Me.StoreDValueToolStripMenuItem})
         Me.StoreValuesToolStripMenuItem.Enabled = False
         Me.StoreValuesToolStripMenuItem.Name = "StoreValuesToolStripMenuItem"
         Me.StoreValuesToolStripMenuItem.Size = New System.Drawing.Size(120, 20)
@@ -506,10 +506,10 @@ Partial Class frmMain
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(141, 6)
         '
-        'ReadBValueToolStripMenuItem
+        'ToolStripSeparator6
         '
-        Me.ReadBValueToolStripMenuItem.Name = "ReadBValueToolStripMenuItem"
-        Me.ReadBValueToolStripMenuItem.Size = New System.Drawing.Size(141, 6)
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(141, 6)
         '
         'StoreCValueToolStripMenuItem
         '
@@ -853,7 +853,7 @@ Partial Class frmMain
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SamplesSecondToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ReadBValueToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents HighLevelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LowLevelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
