@@ -28,8 +28,8 @@ Partial Class frmMain
         Me.btnDisconnect = New System.Windows.Forms.Button()
         Me.cmbPort = New System.Windows.Forms.ComboBox()
         Me.cmbBaud = New System.Windows.Forms.ComboBox()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.lblPort = New System.Windows.Forms.Label()
+        Me.lblBaud = New System.Windows.Forms.Label()
         Me.TransmitData = New System.Windows.Forms.GroupBox()
         Me.txtTransmit = New System.Windows.Forms.TextBox()
         Me.btnSend = New System.Windows.Forms.Button()
@@ -160,25 +160,25 @@ Partial Class frmMain
         Me.cmbBaud.TabIndex = 3
         Me.ToolTip1.SetToolTip(Me.cmbBaud, "Default is 9600")
         '
-        'Label1
+        'lblPort
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(13, 56)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(65, 16)
-        Me.Label1.TabIndex = 4
-        Me.Label1.Text = "COM Port"
+        Me.lblPort.AutoSize = True
+        Me.lblPort.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPort.Location = New System.Drawing.Point(13, 56)
+        Me.lblPort.Name = "lblPort"
+        Me.lblPort.Size = New System.Drawing.Size(65, 16)
+        Me.lblPort.TabIndex = 4
+        Me.lblPort.Text = "COM Port"
         '
-        'Label2
+        'lblBaud
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(257, 56)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(72, 16)
-        Me.Label2.TabIndex = 5
-        Me.Label2.Text = "Baud Rate"
+        Me.lblBaud.AutoSize = True
+        Me.lblBaud.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblBaud.Location = New System.Drawing.Point(257, 56)
+        Me.lblBaud.Name = "lblBaud"
+        Me.lblBaud.Size = New System.Drawing.Size(72, 16)
+        Me.lblBaud.TabIndex = 5
+        Me.lblBaud.Text = "Baud Rate"
         '
         'TransmitData
         '
@@ -779,8 +779,8 @@ Partial Class frmMain
         Me.Controls.Add(Me.lblParity)
         Me.Controls.Add(Me.ReceivedData)
         Me.Controls.Add(Me.TransmitData)
-        Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblBaud)
+        Me.Controls.Add(Me.lblPort)
         Me.Controls.Add(Me.cmbBaud)
         Me.Controls.Add(Me.cmbPort)
         Me.Controls.Add(Me.btnDisconnect)
@@ -810,8 +810,8 @@ Partial Class frmMain
     Friend WithEvents btnDisconnect As System.Windows.Forms.Button
     Friend WithEvents cmbPort As System.Windows.Forms.ComboBox
     Friend WithEvents cmbBaud As System.Windows.Forms.ComboBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblPort As System.Windows.Forms.Label
+    Friend WithEvents lblBaud As System.Windows.Forms.Label
     Friend WithEvents TransmitData As System.Windows.Forms.GroupBox
     Friend WithEvents txtTransmit As System.Windows.Forms.TextBox
     Friend WithEvents btnSend As System.Windows.Forms.Button
