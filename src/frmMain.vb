@@ -28,12 +28,12 @@ Public Class frmMain
 
         Dim count, i As Integer
 
-        Dim MyErrorMsg As String = "This program is designed to showcase the features and functionality of the Honeywell PPT / PPTR / PPT2 or HPA / HPB products." & vbCrLf & vbCrLf
-        MyErrorMsg = MyErrorMsg & "It is intended for use with a single device only (i.e., no networking.)" & vbCrLf & vbCrLf
-        MyErrorMsg = MyErrorMsg & "This program is not designed to be the user's only data acquisition application." & vbCrLf & vbCrLf
-        MyErrorMsg = MyErrorMsg & "A Honeywell PPT / PPTR / PPT2 or HPA / HPB connected to a Serial port (or connected to a USB to Serial port adaptor) is required."
+        Dim strNotice As String = "This program is designed to showcase the features and functionality of the Honeywell PPT / PPTR / PPT2 or HPA / HPB products." & vbCrLf & vbCrLf
+        strNotice = strNotice & "It is intended for use with a single device only (i.e., no networking.)" & vbCrLf & vbCrLf
+        strNotice = strNotice & "This program is not designed to be the user's only data acquisition application." & vbCrLf & vbCrLf
+        strNotice = strNotice & "A Honeywell PPT / PPTR / PPT2 or HPA / HPB connected to a Serial port (or connected to a USB to Serial port adaptor) is required."
 
-        MessageBox.Show(MyErrorMsg, "Honeywell Terminal Software", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(strNotice, "Honeywell Terminal Software", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         rtbReceived.ForeColor = Color.Black
         txtTransmit.ForeColor = Color.Red
@@ -315,13 +315,13 @@ Public Class frmMain
                 ' once. Answering No ends the search early.
                 If Counter = 6 AndAlso strID = "" Then
                     ' Ask the user if they want to find a device longer
-                    Dim strMessage As DialogResult
-                    strMessage = MessageBox.Show("Not quickly finding a connected PPT/PPTR/PPT2 or HPA/HPB, shall we keep looking?  (It may take an added 60 seconds, or more.)" & vbCrLf & vbCrLf & _
-                                                 "This software will open with limited functionality if you click No.", _
-                                                 "Keep trying to find a connected PPT/PPTR/PPT2 or HPA/HPB ?", _
-                                                 MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    Dim answer As DialogResult
+                    answer = MessageBox.Show("Not quickly finding a connected PPT/PPTR/PPT2 or HPA/HPB, shall we keep looking?  (It may take an added 60 seconds, or more.)" & vbCrLf & vbCrLf & _
+                                             "This software will open with limited functionality if you click No.", _
+                                             "Keep trying to find a connected PPT/PPTR/PPT2 or HPA/HPB ?", _
+                                             MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-                    If strMessage = Windows.Forms.DialogResult.No Then
+                    If answer = Windows.Forms.DialogResult.No Then
                         Exit Do
                     End If
                 End If
@@ -587,12 +587,12 @@ Public Class frmMain
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, _
                                             ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
 
-        Dim strMessage As DialogResult
-        strMessage = MessageBox.Show("Unsaved Parameter Changes Will be lost", _
-                                     "Are you sure?", _
-                                     MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
+        Dim answer As DialogResult
+        answer = MessageBox.Show("Unsaved Parameter Changes Will be lost", _
+                                 "Are you sure?", _
+                                 MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
 
-        If strMessage = Windows.Forms.DialogResult.Cancel Then
+        If answer = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         Else
             ' Closing the Serial Port 
