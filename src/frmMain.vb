@@ -26,7 +26,7 @@ Public Class frmMain
 
     Private Sub frmMain_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
-        Dim count, i As Integer
+        Dim i As Integer
 
         Dim strNotice As String = "This program is designed to showcase the features and functionality of the Honeywell PPT / PPTR / PPT2 or HPA / HPB products." & vbCrLf & vbCrLf
         strNotice = strNotice & "It is intended for use with a single device only (i.e., no networking.)" & vbCrLf & vbCrLf
@@ -94,8 +94,6 @@ Public Class frmMain
         cmbCommands.Items.Add("Read Status")
         cmbCommands.Items.Add("Stop uP")
         cmbCommands.Items.Add("Reset uP")
-
-        count = 0
 
         ' Find the Com Port 
         strPortNames = SerialPort.GetPortNames()
@@ -541,9 +539,7 @@ Public Class frmMain
     End Sub
 
     Friend Sub FindPPT(ByVal ID As String)
-        Dim str As String
-        str = "*" & ID & "V=" & Chr(13)
-        SerialPort1.Write(str)
+        SerialPort1.Write("*" & ID & "V=" & Chr(13))
 
     End Sub
     Friend Sub Wait(ByVal Interval As Single)
@@ -916,7 +912,6 @@ Public Class frmMain
     Friend Sub SendInquiry(ByVal Inquire As String)
         Dim tmpCommand As String
 
-        tmpCommand = ""
         ' For example, with ID "07" and "P1", this writes "*07P1" followed by CR.
         tmpCommand = "*" & strID & Inquire & Chr(13)
         SerialPort1.Write(tmpCommand)
@@ -1049,8 +1044,7 @@ Public Class frmMain
                                           ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs) Handles SerialPort1.ErrorReceived
 
         ' This event is raised on the serial port's thread, not the UI thread.
-        Dim erNumber As SerialError = e.EventType
-        Select Case erNumber
+        Select Case e.EventType
             Case SerialError.Frame
                 MessageBox.Show("Framing error.  Check Mismatched COM Settings/adaptor and re-start this program", "COM Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Case SerialError.Overrun
