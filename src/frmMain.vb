@@ -154,7 +154,7 @@ Public Class frmMain
             Do
 
                 ' Ask the Transducer:  Are you a PPT?
-                sMsg = "*" & Counter.ToString("00") & "V=" & Chr(13)
+                sMsg = "*" & Counter.ToString("00") & "V=" & vbCr
                 SerialPort1.Write(sMsg)
 
                 ' Give it 1 second
@@ -199,7 +199,7 @@ Public Class frmMain
                         strResponse = ""
 
                         ' get serial number:
-                        sMsg = "*" & strID & "M=" & Chr(13)
+                        sMsg = "*" & strID & "M=" & vbCr
                         SerialPort1.Write(sMsg)
 
                         ' Give it 1 second
@@ -288,7 +288,7 @@ Public Class frmMain
                             ' ask for delta pressure offset value 
                             strResponse = ""
 
-                            sMsg = "*" & strID & "RD020" & Chr(13)
+                            sMsg = "*" & strID & "RD020" & vbCr
 
                             SerialPort1.Write(sMsg)
 
@@ -465,14 +465,14 @@ Public Class frmMain
 
         ' A CR is appended only when the text has none. Text that already contains a CR is sent as
         ' it is.
-        If InStr(txtTransmit.Text, Chr(13)) = 0 Then
-            SerialPort1.Write(txtTransmit.Text & Chr(13))
+        If InStr(txtTransmit.Text, vbCr) = 0 Then
+            SerialPort1.Write(txtTransmit.Text & vbCr)
         Else
             SerialPort1.Write(txtTransmit.Text)
         End If
 
         rtbReceived.SelectionColor = Color.Red
-        rtbReceived.AppendText((txtTransmit.Text & Chr(13)).Replace(vbCr, strShownCr))
+        rtbReceived.AppendText((txtTransmit.Text & vbCr).Replace(vbCr, strShownCr))
         rtbReceived.SelectionColor = Color.Black
     End Sub
 
@@ -490,7 +490,7 @@ Public Class frmMain
         ' Replies are shown only after a CR arrives, once a type is known, and while rtbReceived
         ' is visible. rtbReceived stays hidden until Initialize ends. Until then, replies pile up
         ' in strResponse for Initialize to parse instead of being displayed and cleared.
-        If InStr(strResponse, Chr(13)) > 0 AndAlso strPPTtype <> "" Then
+        If InStr(strResponse, vbCr) > 0 AndAlso strPPTtype <> "" Then
             If rtbReceived.Visible Then
                 UpdateRTB(strResponse)
             End If
@@ -539,7 +539,7 @@ Public Class frmMain
     End Sub
 
     Friend Sub FindPPT(ByVal ID As String)
-        SerialPort1.Write("*" & ID & "V=" & Chr(13))
+        SerialPort1.Write("*" & ID & "V=" & vbCr)
 
     End Sub
     Friend Sub Wait(ByVal Interval As Single)
@@ -913,7 +913,7 @@ Public Class frmMain
         Dim tmpCommand As String
 
         ' For example, with ID "07" and "P1", this writes "*07P1" followed by CR.
-        tmpCommand = "*" & strID & Inquire & Chr(13)
+        tmpCommand = "*" & strID & Inquire & vbCr
         SerialPort1.Write(tmpCommand)
         rtbReceived.SelectionColor = Color.Red
         txtTransmit.Text = "*" & strID & Inquire
@@ -926,13 +926,13 @@ Public Class frmMain
     Friend Sub SendCommand(ByVal cmd As String)
         Dim tmpCommand As String
         ' Wake it up
-        tmpCommand = "*" & strID & "WE" & Chr(13)
+        tmpCommand = "*" & strID & "WE" & vbCr
         SerialPort1.Write(tmpCommand)
         rtbReceived.SelectionColor = Color.Red
         txtTransmit.Text = "*" & strID & "WE"
         rtbReceived.AppendText(tmpCommand.Replace(vbCr, strShownCr))
 
-        tmpCommand = "*" & strID & cmd & Chr(13)
+        tmpCommand = "*" & strID & cmd & vbCr
         SerialPort1.Write(tmpCommand)
         btnSend.Enabled = False
         txtTransmit.Text = "*" & strID & cmd
