@@ -1,4 +1,4 @@
-' Jobs 1 to 3: start, connect and identify the device, disconnect; Initialize's rules.
+' Start, connect and identify the device, disconnect; Initialize's rules.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class ConnectTests

@@ -1,4 +1,4 @@
-' Jobs 9 to 19: the menus, help, the port settings, serial errors and closing the window.
+' The menus, help, the port settings, serial errors and closing the window.
 Public Class MenuTests
 
     <Fact>

@@ -1,4 +1,4 @@
-' Jobs 4 to 8: manual send, received data, Command Select, Pressure Units, Run / Stop Continuous.
+' Manual send, received data, Command Select, Pressure Units, Run / Stop Continuous.
 Public Class TransmitTests
 
     <Fact>
