@@ -167,13 +167,9 @@ Public Class frmMain
                         ' Someone else has erred. Try again.
                         strResponse = ""
                     Else
-                        ' A reply with "?" only in the first position also holds the responding
-                        ' ID in characters 2 and 3. A "?" anywhere after the first character is
-                        ' treated as garbled data, and the form closes.
-                        If Mid(strResponse, 1, 1) = "?" And InStr(2, strResponse, "?") = 0 Then
-                            strID = Mid(strResponse, 2, 2)
-                            strOrigID = strID
-                        ElseIf InStr(2, strResponse, "?") > 0 Then
+                        ' A "?" anywhere after the first character is treated as garbled data, and
+                        ' the form closes.
+                        If InStr(2, strResponse, "?") > 0 Then
                             ' It didn't understand.
                             sMsg = "Incoming data is garbled ( " & strResponse & " )"
                             sMsg = sMsg & vbCrLf & "Are you sure about the Com Port Settings?" & vbCrLf
@@ -188,8 +184,8 @@ Public Class frmMain
                             Me.Close()
                             Exit Sub
                         Else
-                            ' Characters 2 and 3 of the reply hold the responding ID. For example,
-                            ' a reply beginning "?07" gives "07".
+                            ' Characters 2 and 3 of the reply hold the responding ID, also when it
+                            ' begins with "?": a reply beginning "?07" gives "07".
                             strID = Mid(strResponse, 2, 2)
                             strOrigID = strID
                         End If
